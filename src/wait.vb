@@ -1,0 +1,3 @@
+Public Class wait
+
+End Class
