@@ -144,4 +144,26 @@ Public Class Form1Tests
                        End Sub)
     End Sub
 
+    'The browser's stand-in, first on PATH by stubs/run, hands the address to xdg-open: here a recording one of the test's own.
+    <Fact>
+    Public Sub OnlineHelpHandsAddressToBrowser()
+        Dim dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "xdg-open-recorder")).FullName
+        Dim record As String = IO.Path.Combine(dir, "address")
+        IO.File.Delete(record)
+        IO.File.WriteAllText(IO.Path.Combine(dir, "xdg-open"), "#!/bin/sh" & vbLf & "printf %s ""$*"" > " & record & ".new && mv " & record & ".new " & record & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(dir, "xdg-open")).WaitForExit()
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", dir & ":" & path)
+        Try
+            Load(New User, Sub(main)
+                               DirectCast(User.Control(Of MenuStrip)(main, "MenuStrip1").Items(1), ToolStripMenuItem).DropDownItems(0).PerformClick()
+                               Threading.SpinWait.SpinUntil(Function() IO.File.Exists(record), 10000)
+                               Assert.Equal("http://www.mivania.example/help/investguide.html", IO.File.ReadAllText(record))
+                               Assert.True(main.Visible)
+                           End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+    End Sub
+
 End Class
