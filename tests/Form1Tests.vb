@@ -34,6 +34,24 @@ Public Class Form1Tests
         Assert.StartsWith("Demo Version Notice: This is a DEMO version", user.Messages(1))
     End Sub
 
+    <Runtime.InteropServices.DllImport("libc", SetLastError:=True)>
+    Private Shared Function unshare(ByVal flags As Integer) As Integer
+    End Function
+
+    'With no network the load says so and ends, asking nothing about the licence: the UI thread, its display
+    'connection already made by User's timer, moves into a network namespace of its own (CLONE_NEWNET), holding only lo.
+    <Fact>
+    Public Sub NoNetworkEndsAtStart()
+        Dim user As New User
+        user.Run(Sub()
+                     Assert.Equal(0, unshare(&H40000000))
+                     Dim main As New Form1
+                     main.Show()
+                     Assert.False(main.Visible)
+                 End Sub)
+        Assert.Equal({"Invalid Start-Up Conditions: No internet connection found"}, user.Messages)
+    End Sub
+
     'Answering No runs demo mode: the newest 2 monthly and 3 weekly rows and both pairs of boxes read DEMO.
     <Fact>
     Public Sub DemoModeMasksNewestRows()
