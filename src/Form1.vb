@@ -336,18 +336,22 @@ Public Class Form1
         requestdir.Credentials = New NetworkCredential("<ftp-user>", "<ftp-password>")
         requestdir.Method = WebRequestMethods.Ftp.DownloadFile
 
-        'Place the download result in a stream reader
-        Dim responsedir As New StreamReader(requestdir.GetResponse().GetResponseStream())
+        Dim responsedir As StreamReader = Nothing
         Dim sContents As String
 
         Try
+
+            'Place the download result in a stream reader
+            responsedir = New StreamReader(requestdir.GetResponse().GetResponseStream())
 
             'Place the result in the temp file
             sContents = responsedir.ReadToEnd()
             My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.Temp & "\TradeTempMonth.txt", sContents, False)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            If responsedir IsNot Nothing Then responsedir.Close()
+            Return
         End Try
 
         'Just to be safe after loading information close the stream reader
@@ -368,18 +372,22 @@ Public Class Form1
         requestdir.Credentials = New NetworkCredential("<ftp-user>", "<ftp-password>")
         requestdir.Method = WebRequestMethods.Ftp.DownloadFile
 
-        'Place the download result in a stream reader
-        Dim responsedir As New StreamReader(requestdir.GetResponse().GetResponseStream())
+        Dim responsedir As StreamReader = Nothing
         Dim sContents As String
 
         Try
+
+            'Place the download result in a stream reader
+            responsedir = New StreamReader(requestdir.GetResponse().GetResponseStream())
 
             'Place the result in the temp file
             sContents = responsedir.ReadToEnd()
             My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.Temp & "\TradeTempWeek.txt", sContents, False)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            If responsedir IsNot Nothing Then responsedir.Close()
+            Return
         End Try
 
         'Just to be safe after loading information close the stream reader
@@ -442,6 +450,8 @@ Public Class Form1
             End If
 
         Loop Until sLine Is Nothing
+
+        ContentsReader.Close()
 
         txtPositionMonth.Text = sDirection
         txtStrengthMonth.Text = sStrength
@@ -517,6 +527,8 @@ Public Class Form1
             End If
 
         Loop Until sLine Is Nothing
+
+        ContentsReader.Close()
 
         txtPositionWeek.Text = sDirection
         txtStrengthWeek.Text = sStrength

@@ -66,30 +66,45 @@ Public Class Form1Tests
                                               For Each box In {"txtPositionMonth", "txtStrengthMonth", "txtPositionWeek", "txtStrengthWeek"}
                                                   Assert.Equal("DEMO", User.Control(Of TextBox)(main, box).Text)
                                               Next
-                                          End Sub)
+                       End Sub)
         Assert.Contains(user.Messages, Function(m) m.StartsWith("Demo Version Notice: "))
+    End Sub
+
+    'Fetched again with the server unreachable (the UI thread in a network namespace of its own), the error
+    'is shown and the rows stay as they are.
+    Private Shared Sub FetchUnreachable(ByVal main As Form1, ByVal fetch As String, ByVal list As String)
+        Dim rows = User.Rows(User.Control(Of ListView)(main, list))
+        Assert.Equal(0, unshare(&H40000000))
+        User.CallPrivate(main, fetch)
+        Assert.Equal(rows, User.Rows(User.Control(Of ListView)(main, list)))
     End Sub
 
     'guider_month.txt from the FTP stand-in: 8 lines, the first with b NaN; newest on top, under the 2 DEMO rows.
     <Fact>
     Public Sub LongTermAnalysisShowsFetchedMonths()
-        Load(New User, Sub(main)
+        Dim user As New User
+        Load(user, Sub(main)
                            Dim rows = User.Rows(User.Control(Of ListView)(main, "ListViewLongTerm"))
                            Assert.Equal(7, rows.Length)
                            Assert.Equal("2026-10-01,LONG,3.1,50513,6745,21976", rows(2))
                            Assert.Equal("2026-09-01,SHORT,2.4,48402,6483,20811", rows(3))
                            Assert.Equal("2026-06-01,LONG,1.7,49010,6532,20987", rows(6))
+                           FetchUnreachable(main, "GetMonthly", "ListViewLongTerm")
                        End Sub)
+        Assert.Equal(3, user.Messages.Count)
     End Sub
 
     <Fact>
     Public Sub ShortTermAnalysisShowsFetchedWeeks()
-        Load(New User, Sub(main)
+        Dim user As New User
+        Load(user, Sub(main)
                            Dim rows = User.Rows(User.Control(Of ListView)(main, "ListViewShortTerm"))
                            Assert.Equal(8, rows.Length)
                            Assert.Equal("2026-11-23,SHORT,0.6,50488,6752,21871", rows(3))
                            Assert.Equal("2026-10-26,LONG,0.5,50344,6740,21805", rows(7))
+                           FetchUnreachable(main, "GetWeekly", "ListViewShortTerm")
                        End Sub)
+        Assert.Equal(3, user.Messages.Count)
     End Sub
 
     'A file of the test's own, shown by DisplayMonthly and DisplayWeekly after the demo start:
@@ -103,7 +118,6 @@ Public Class Form1Tests
                            For Each part In {"Month", "Week"}
                                Dim list As String = If(part = "Month", "ListViewLongTerm", "ListViewShortTerm")
                                User.Control(Of ListView)(main, list).Items.Clear()
-                               User.CloseLeftFiles()
                                IO.File.WriteAllText(temp & "\TradeTemp" & part & ".txt", lines)
                                User.CallPrivate(main, If(part = "Month", "DisplayMonthly", "DisplayWeekly"))
                                Dim rows = User.Rows(User.Control(Of ListView)(main, list))

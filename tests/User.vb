@@ -17,7 +17,6 @@ Friend Class User
     Private WithEvents Clock As System.Windows.Forms.Timer
 
     Public Sub Run(ByVal body As Action)
-        CloseLeftFiles()
         Dim failure As ExceptionDispatchInfo = Nothing
         Dim ui As New Thread(Sub()
                                  Clock = New System.Windows.Forms.Timer With {.Interval = 50}
@@ -57,12 +56,6 @@ Friend Class User
                 f.DialogResult = If(f.Text = "Invalid License Notice", LicenceAnswer, DialogResult.OK)
             End If
         Next
-    End Sub
-
-    'DisplayMonthly and DisplayWeekly leave their temp file open; the program loads once, a test process often
-    Public Shared Sub CloseLeftFiles()
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
     End Sub
 
     Public Shared Function Control(Of T As Control)(ByVal form As Form, ByVal name As String) As T
