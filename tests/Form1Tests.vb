@@ -66,7 +66,7 @@ Public Class Form1Tests
                                               For Each box In {"txtPositionMonth", "txtStrengthMonth", "txtPositionWeek", "txtStrengthWeek"}
                                                   Assert.Equal("DEMO", User.Control(Of TextBox)(main, box).Text)
                                               Next
-                       End Sub)
+                                          End Sub)
         Assert.Contains(user.Messages, Function(m) m.StartsWith("Demo Version Notice: "))
     End Sub
 
